@@ -22,4 +22,11 @@ Public Class PartTests
     Public Sub SettingsValueIsOneSharedObject()
         Assert.Same(Global.パケット計算.MySettings.Value, Global.パケット計算.MySettings.Value)
     End Sub
+
+    <Fact>
+    Public Sub ResourcesFindTheirSetAndGiveNothingForAnUnknownName()
+        Dim manager = Global.パケット計算.My.Resources.ResourceManager
+        Assert.NotNull(manager.GetResourceSet(Global.System.Globalization.CultureInfo.InvariantCulture, True, False))
+        Assert.Null(manager.GetString("NoSuchResource"))
+    End Sub
 End Class
