@@ -19,8 +19,8 @@ Public Class PartTests
     End Sub
 
     <Fact>
-    Public Sub SettingsValueIsOneSharedObject()
-        Assert.Same(Global.パケット計算.MySettings.Value, Global.パケット計算.MySettings.Value)
+    Public Sub SettingsDefaultIsOneSharedObject()
+        Assert.Same(Global.パケット計算.MySettings.Default, Global.パケット計算.MySettings.Default)
     End Sub
 
     <Fact>
